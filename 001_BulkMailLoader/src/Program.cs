@@ -5,9 +5,7 @@ using EmailAddressFinder;
 using SplashScreen;
 using System.IO;
 using System.Xml.Serialization;
-using QUARITIXEmailAddressFinder;
 using System.Diagnostics;
-using EmailAddressFinder.Utils;
 using System.Xml;
 using System.Globalization;
 using System.Threading;
@@ -32,10 +30,10 @@ namespace BulkMailLoader
             dlg.OnShowErrorReport +=
                 new UnhandledException.UnhandledExceptionDlg.SendExceptionClickHandler(delegate(object sender, UnhandledException.SendExceptionClickEventArgs ar)
                 {
-                    MessageBox.Show(QUARITIXEmailAddressFinder.Properties.Resources.AppUnhnadleError + ":\n" +
+                    MessageBox.Show(EmailAddressFinder.Properties.Resources.AppUnhnadleError + ":\n" +
                         ar.UnhandledException.Message + "\n" +
                         ar.UnhandledException.StackTrace + "\n" +
-                        (ar.RestartApp ? QUARITIXEmailAddressFinder.Properties.Resources.AppWillRestart : QUARITIXEmailAddressFinder.Properties.Resources.AppWillShutDown)
+                        (ar.RestartApp ? EmailAddressFinder.Properties.Resources.AppWillRestart : EmailAddressFinder.Properties.Resources.AppWillShutDown)
                         );
                 });
             dlg.OnSendExceptionClick += new UnhandledException.UnhandledExceptionDlg.SendExceptionClickHandler(delegate(object sender, UnhandledException.SendExceptionClickEventArgs ar)
@@ -157,7 +155,7 @@ namespace BulkMailLoader
 
             try
             {
-                string finalPath = Application.UserAppDataPath + "\\..\\" + "EmailListExtractorSettings.xml";
+                string finalPath = Application.UserAppDataPath + "\\..\\" + "EmailAddressFinderSettings.xml";
 
                 if (System.IO.File.Exists(finalPath))
                 {

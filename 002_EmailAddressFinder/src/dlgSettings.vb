@@ -139,7 +139,7 @@ Public Class dlgSettings
             mySetting.UseURLFilter = checkEditURLFilter.Checked
             mySetting.MaxThreads = Int32.Parse(spinEditMaxThreads.EditValue.ToString)
             mySetting.MaxinumURLToFound = Int32.Parse(spinEditMaximunURLs.EditValue.ToString)
-            txtSearchDuration.Text = mySetting.MaximunMinutes.ToString
+            mySetting.MaximunMinutes = Int32.Parse(txtSearchDuration.Text)
             mySetting.EnableWebPageVisitCustomDelayInSec = checkEditEnablWebPageVisitDelay.Checked
             ' No emptiness check here, so an empty delay box throws and stops the save at this
             ' point.
