@@ -70,8 +70,12 @@ namespace BulkMailLoader.Tests
             string whole = Path.GetTempFileName(), part = Path.GetTempFileName();
             File.Delete(part);
 
-            Assert.True(Download(url, whole, null).DownloadCompleted);
-            Assert.Equal(served, File.ReadAllBytes(whole));
+            for (int time = 0; time < 2; time++)
+            {
+                // The second time, the kept file is already whole: the server refuses the range.
+                Assert.True(Download(url, whole, null).DownloadCompleted);
+                Assert.Equal(served, File.ReadAllBytes(whole));
+            }
 
             frmUpdate cancelled = Download(url, part, delegate(frmUpdate dialog)
             {

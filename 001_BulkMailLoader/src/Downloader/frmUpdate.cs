@@ -73,12 +73,18 @@ namespace BulkMailLoader.Downloader
         private void worker_DoWork(object sender, DoWorkEventArgs e)
         {
             long written = resume && File.Exists(DownloadingTo) ? new FileInfo(DownloadingTo).Length : 0;
-            HttpWebRequest request = (HttpWebRequest)WebRequest.Create(url);
-            if (written > 0)
+            HttpWebResponse response;
+            try
             {
-                request.AddRange(written);
+                response = Request(written);
             }
-            using (HttpWebResponse response = (HttpWebResponse)request.GetResponse())
+            catch (WebException ex) when (written > 0 && ex.Response is HttpWebResponse && ((HttpWebResponse)ex.Response).StatusCode == HttpStatusCode.RequestedRangeNotSatisfiable)
+            {
+                // The kept part is as long as the served file, or longer: it is downloaded whole again.
+                written = 0;
+                response = Request(0);
+            }
+            using (response)
             {
                 // A server that ignores the range sends the whole file, which then replaces the part.
                 if (response.StatusCode != HttpStatusCode.PartialContent)
@@ -105,6 +111,17 @@ namespace BulkMailLoader.Downloader
                 }
                 e.Result = response.ContentLength < 0 || written == total;
             }
+        }
+
+        /// <summary>Asks for the file from the given byte on.</summary>
+        private HttpWebResponse Request(long from)
+        {
+            HttpWebRequest request = (HttpWebRequest)WebRequest.Create(url);
+            if (from > 0)
+            {
+                request.AddRange(from);
+            }
+            return (HttpWebResponse)request.GetResponse();
         }
 
         private void worker_ProgressChanged(object sender, ProgressChangedEventArgs e)
