@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Security.Cryptography
-Imports System.Text
-
 Namespace Global.QUARITIX.Crypto
     ''' <summary>
     ''' Encrypts text with AES under a key derived from a pass, and writes the result as Base64, so

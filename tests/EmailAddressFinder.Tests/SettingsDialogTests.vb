@@ -1,9 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Xml.Serialization
-Imports EmailAddressFinder.Properties
-Imports Xunit
-
 ''' <summary>
 ''' The settings dialog and the main window, used as a person would: controls found by name, buttons
 ''' pressed, and each modal dialog that a handler opens answered from a timer.

@@ -1,17 +1,15 @@
-Imports System.Resources
-
 Namespace Properties
     ''' <summary>
     ''' The program's texts, read from Resources.resx: the URL word dialog's title and descriptions,
     ''' the upgrade address, and the unhandled-error messages that the start shows.
     ''' </summary>
     Public Class Resources
-        Private Shared resourceMan As ResourceManager
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
 
-        Public Shared ReadOnly Property ResourceManager() As ResourceManager
+        Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If resourceMan Is Nothing Then
-                    resourceMan = New ResourceManager("EmailAddressFinder.Properties.Resources", GetType(Resources).Assembly)
+                    resourceMan = New Global.System.Resources.ResourceManager("EmailAddressFinder.Properties.Resources", GetType(Resources).Assembly)
                 End If
                 Return resourceMan
             End Get

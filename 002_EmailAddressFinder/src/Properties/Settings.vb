@@ -1,12 +1,10 @@
-Imports System.Configuration
-
 Namespace Properties
     ''' <summary>
     ''' The application settings: SettingsPasswordPass is the pass that the proxy password is
     ''' encrypted with in the settings file.
     ''' </summary>
     Friend NotInheritable Class Settings
-        Inherits ApplicationSettingsBase
+        Inherits Global.System.Configuration.ApplicationSettingsBase
 
         Private Shared ReadOnly defaultInstance As Settings = CType(Synchronized(New Settings()), Settings)
 
@@ -16,7 +14,7 @@ Namespace Properties
             End Get
         End Property
 
-        <ApplicationScopedSetting(), DefaultSettingValue("EmailAddressFinder.ProxyPassword.Pass")>
+        <Global.System.Configuration.ApplicationScopedSetting(), Global.System.Configuration.DefaultSettingValue("EmailAddressFinder.ProxyPassword.Pass")>
         Public ReadOnly Property SettingsPasswordPass() As String
             Get
                 Return CType(Me("SettingsPasswordPass"), String)
