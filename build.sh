@@ -1,6 +1,6 @@
 #!/bin/bash
 # Installs what this machine lacks (Mono, Xvfb and nginx from Debian's packages), then builds the
-# program, the stand-in setup file and the tests in the configuration given (Debug by default).
+# program and the stand-in setup file in the configuration given (Debug by default).
 set -e
 cd "$(dirname "$0")"
 if ! command -v mono > /dev/null || ! command -v xvfb-run > /dev/null || ! command -v nginx > /dev/null; then
