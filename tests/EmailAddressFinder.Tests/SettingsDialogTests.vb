@@ -234,10 +234,12 @@ Public Class SettingsDialogTests
 
     <Fact>
     Public Sub CheckBoxesEnableTheirGroups()
-        Dim dlg As Form = Open(New AppSettings, 0)
+        Dim dlg As Form = Open(New AppSettings With {.UseProxyServer = True}, 0)
         For Each pair In {"checkEditUsePhrase groupBoxPhrase", "checkEditUseProxyServer groupBoxProxy", "checkEditURLFilter groupBoxURLFilter",
                           "checkEditEnablWebPageVisitDelay groupBoxTimeOut"}
             Dim names As String() = pair.Split(" "c)
+            Assert.Equal(names(1) = "groupBoxProxy", C(dlg, names(1)).Enabled)
+            Assert.Equal(C(dlg, names(0)).Checked, C(dlg, names(1)).Enabled)
             For Each value In {True, False}
                 C(dlg, names(0)).Checked = value
                 Assert.Equal(value, C(dlg, names(1)).Enabled)
