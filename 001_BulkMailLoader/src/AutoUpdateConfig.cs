@@ -19,7 +19,10 @@ namespace QUARITIXAutoUpdater
 
         public string AppCurrentVersion { get; private set; }
 
-        /// <summary>Downloads the update description at url; False when it can't be had or read.</summary>
+        /// <summary>
+        /// Downloads the update description at url; False when it can't be had or read, or when the
+        /// setup file, which the program runs, isn't offered over HTTPS.
+        /// </summary>
         public bool LoadConfig(string url)
         {
             try
@@ -32,7 +35,7 @@ namespace QUARITIXAutoUpdater
                 AvailableVersion = root["AvailableVersion"].InnerText;
                 AppFileURL = root["AppFileURL"].InnerText;
                 AppFileName = root["AppFileName"].InnerText;
-                return true;
+                return new Uri(AppFileURL).Scheme == Uri.UriSchemeHttps;
             }
             catch (Exception)
             {

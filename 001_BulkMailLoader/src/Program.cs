@@ -58,7 +58,7 @@ namespace BulkMailLoader
             string CurrentVersion = null; string path;
 
             QUARITIXAutoUpdater.AutoUpdateConfig autoUpdate = new QUARITIXAutoUpdater.AutoUpdateConfig();
-            if (autoUpdate.LoadConfig("http://www.extractor-updates.example/AppUpdaters/EmailListExtractorUpdateVersionv1.xml"))
+            if (autoUpdate.LoadConfig("https://www.extractor-updates.example/AppUpdaters/EmailListExtractorUpdateVersionv1.xml"))
             {
                 
                 AvailableVersion = autoUpdate.AvailableVersion;
@@ -162,11 +162,13 @@ namespace BulkMailLoader
                     //Load Settings
                     EmailAddressFinder.AppSettings _appSettings;
                     XmlSerializer xmlReader = new XmlSerializer(typeof(EmailAddressFinder.AppSettings));
-                    System.IO.TextReader tr = new System.IO.StreamReader(finalPath);
-                    XmlTextReader tReader = new XmlTextReader(tr);
-                    tReader.XmlResolver = null;
-                    _appSettings = (AppSettings)xmlReader.Deserialize(tReader);
-                    tr.Close();
+                    using (System.IO.TextReader tr = new System.IO.StreamReader(finalPath))
+                    {
+                        XmlTextReader tReader = new XmlTextReader(tr);
+                        tReader.XmlResolver = null;
+                        _appSettings = (AppSettings)xmlReader.Deserialize(tReader);
+                        tr.Close();
+                    }
 
                     //now set the language
                     if (_appSettings.ProgramUILanguage == "fr")

@@ -14,7 +14,7 @@ namespace BulkMailLoader.Tests
     /// </summary>
     public class UpdateTests
     {
-        private const string UpdateUrl = "http://www.extractor-updates.example/AppUpdaters/EmailListExtractorUpdateVersionv1.xml";
+        private const string UpdateUrl = "https://www.extractor-updates.example/AppUpdaters/EmailListExtractorUpdateVersionv1.xml";
         private static readonly string Folder = Path.GetDirectoryName(typeof(AutoUpdateConfig).Assembly.Location);
         private static readonly string ServedFolder = Path.Combine(Folder, "../../../../../stubs/update-server/www");
 
@@ -30,7 +30,7 @@ namespace BulkMailLoader.Tests
         }
 
         [Fact]
-        public void AnUnreachableServerOrAMissingFileGivesFalse()
+        public void AnUnreachableServerAMissingFileOrASetupFileOverPlainHttpGivesFalse()
         {
             IWebProxy proxy = WebRequest.DefaultWebProxy;
             WebRequest.DefaultWebProxy = null;
@@ -43,6 +43,10 @@ namespace BulkMailLoader.Tests
                 WebRequest.DefaultWebProxy = proxy;
             }
             Assert.False(new AutoUpdateConfig().LoadLocalConfig(Path.Combine(ServedFolder, "missing.xml")));
+
+            string plain = Path.GetTempFileName();
+            File.WriteAllText(plain, File.ReadAllText(Path.Combine(ServedFolder, "AppUpdaters/EmailListExtractorUpdateVersionv1.xml")).Replace("https:", "http:"));
+            Assert.False(new AutoUpdateConfig().LoadConfig(new Uri(plain).AbsoluteUri));
         }
 
         /// <summary>Shows the download dialog; press, when given, is called on it every 50 ms until it closes.</summary>
@@ -65,7 +69,7 @@ namespace BulkMailLoader.Tests
         [Fact]
         public void ADownloadCompletesOrIsCancelledAndResumed()
         {
-            string url = "http://www.extractor-updates.example/downloads/EmailListExtractorSetup.exe";
+            string url = "https://www.extractor-updates.example/downloads/EmailListExtractorSetup.exe";
             byte[] served = File.ReadAllBytes(Path.Combine(ServedFolder, "downloads/EmailListExtractorSetup.exe"));
             string whole = Path.GetTempFileName(), part = Path.GetTempFileName();
             File.Delete(part);
@@ -98,7 +102,7 @@ namespace BulkMailLoader.Tests
         public void AFailedDownloadSaysWhyAndIsNotCompleted()
         {
             string status = null;
-            frmUpdate failed = Download("http://www.extractor-updates.example/downloads/missing.exe", Path.GetTempFileName(), delegate(frmUpdate dialog)
+            frmUpdate failed = Download("https://www.extractor-updates.example/downloads/missing.exe", Path.GetTempFileName(), delegate(frmUpdate dialog)
             {
                 Button close = (Button)Find(dialog, "buttonCancel");
                 if (close.Text == "Close")
