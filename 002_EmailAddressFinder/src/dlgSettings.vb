@@ -56,7 +56,8 @@ Public Class dlgSettings
     ''' </summary>
     Private Sub LoadSettings()
         ' An exception at any step ends loading there, leaving the remaining controls at their
-        ' designer values, and nothing is shown to the user.
+        ' designer values; the error is shown, so that OK is not pressed unawares over the stored
+        ' settings.
         Try
 
             checkEditUsePhrase.Checked = mySetting.UseEmailAddressPhrases
@@ -111,15 +112,22 @@ Public Class dlgSettings
             ' Decrypted last, with the key from the application settings, using the same key that
             ' SaveSettings passes to Encrypt.
             txtPassword.EditValue = QUARITIX.Crypto.QUARITIXStringAndFileCrypto.Decrypt(mySetting.ProxySertverPassword, Global.EmailAddressFinder.Properties.Settings.Default.SettingsPasswordPass)
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, Me.ProductName, MessageBoxButtons.OK)
         End Try
     End Sub
 
-    Private Sub SaveSettings()
+    ''' <summary>
+    ''' True once the file is written; on an error it shows the error, puts mySetting back as it was
+    ''' and returns False.
+    ''' </summary>
+    Private Function SaveSettings() As Boolean
         Dim configFileStream As System.IO.TextWriter = Nothing
+        Dim before As New System.IO.StringWriter
+        Call New Xml.Serialization.XmlSerializer(GetType(AppSettings)).Serialize(before, mySetting)
         Try
-            ' mySetting is changed field by field, so if a later parse throws, the fields already
-            ' assigned stay changed in memory while the XML file is not written.
+            ' mySetting is changed field by field; if a later parse throws, the Catch puts back the
+            ' copy taken above, so nothing stays changed in memory, and the XML file is not written.
             mySetting.UseEmailAddressPhrases = checkEditUsePhrase.Checked
             mySetting.UseProxyServer = checkEditUseProxyServer.Checked
             ' An empty timeout leaves the previous value in place; non-numeric text makes
@@ -187,13 +195,19 @@ Public Class dlgSettings
             configFileStream = New System.IO.StreamWriter(fileName)
             x.Serialize(configFileStream, mySetting)
             configFileStream.Close()
+            Return True
         Catch ex As Exception
             If configFileStream IsNot Nothing Then configFileStream.Close()
+            Dim old As Object = New Xml.Serialization.XmlSerializer(GetType(AppSettings)).Deserialize(New System.IO.StringReader(before.ToString))
+            For Each p As Reflection.PropertyInfo In GetType(AppSettings).GetProperties()
+                p.SetValue(mySetting, p.GetValue(old))
+            Next
             MessageBox.Show(Me, ex.Message, Me.ProductName, MessageBoxButtons.OK)
+            Return False
         Finally
             If configFileStream IsNot Nothing Then configFileStream.Close()
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' The proxy fields are editable only while the proxy checkbox is ticked.
@@ -221,10 +235,10 @@ Public Class dlgSettings
 
     ''' <summary>
     ''' The selected index is captured before the edit dialog opens so the edited text replaces the
-    ''' same row; the check on Items.Count only skips an empty list.
+    ''' same row; with no row selected nothing happens.
     ''' </summary>
     Private Sub btnEditWordorPhrase_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditWordorPhrase.Click
-        If listEmailPhrase.Items.Count > 0 Then
+        If listEmailPhrase.SelectedIndex >= 0 Then
             Dim itemIndex As Integer = listEmailPhrase.SelectedIndex
             Dim frm As New AddPhrasesToExclude
             frm.txtWordOrPhrase.Text = listEmailPhrase.SelectedValue.ToString()
@@ -258,10 +272,11 @@ Public Class dlgSettings
     End Sub
 
     ''' <summary>
-    ''' SaveSettings handles its own errors, so the dialog always closes with OK once it returns.
+    ''' The dialog closes with OK only once SaveSettings has written the file; after a failed save,
+    ''' which SaveSettings shows, it stays open for the value to be put right.
     ''' </summary>
     Private Sub btnButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnButton.Click
-        SaveSettings()
+        If Not SaveSettings() Then Return
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -336,10 +351,10 @@ Public Class dlgSettings
 
     ''' <summary>
     ''' Edits the selected entry in place, with the index captured before the dialog opens, as in
-    ''' the phrase editor.
+    ''' the phrase editor; with no entry selected nothing happens.
     ''' </summary>
     Private Sub btnEditContainLink_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditContainLink.Click
-        If listBoxControlUseURL.Items.Count > 0 Then
+        If listBoxControlUseURL.SelectedIndex >= 0 Then
             Dim itemIndex As Integer = listBoxControlUseURL.SelectedIndex
             Dim frm As New AddPhrasesToExclude
             frm.Text = Global.EmailAddressFinder.Properties.Resources.AddURLWordWinTitle
@@ -354,7 +369,7 @@ Public Class dlgSettings
     End Sub
 
     Private Sub btnEditDotContainURL_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditDotContainURL.Click
-        If listBoxControlDoNotUSeURL.Items.Count > 0 Then
+        If listBoxControlDoNotUSeURL.SelectedIndex >= 0 Then
             Dim itemIndex As Integer = listBoxControlDoNotUSeURL.SelectedIndex
             Dim frm As New AddPhrasesToExclude
             frm.Text = Global.EmailAddressFinder.Properties.Resources.AddURLWordWinTitle
@@ -370,16 +385,16 @@ Public Class dlgSettings
 
     ''' <summary>
     ''' Removes only the single SelectedIndex, unlike the phrase list, which removes every selected
-    ''' item.
+    ''' item; with none selected nothing happens.
     ''' </summary>
     Private Sub btnRemoveContainLink_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemoveContainLink.Click
-        If listBoxControlUseURL.Items.Count > 0 Then
+        If listBoxControlUseURL.SelectedIndex >= 0 Then
             listBoxControlUseURL.Items.RemoveAt(listBoxControlUseURL.SelectedIndex)
         End If
     End Sub
 
     Private Sub btnRemoveDoNotContainURL_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemoveDoNotContainURL.Click
-        If listBoxControlDoNotUSeURL.Items.Count > 0 Then
+        If listBoxControlDoNotUSeURL.SelectedIndex >= 0 Then
             listBoxControlDoNotUSeURL.Items.RemoveAt(listBoxControlDoNotUSeURL.SelectedIndex)
         End If
     End Sub
@@ -416,10 +431,11 @@ Public Class dlgSettings
     End Sub
 
     ''' <summary>
-    ''' Edits only the first selected row; both texts are trimmed when written back, and the active
-    ''' flag is taken from the dialog's checkbox.
+    ''' Edits only the first selected row, and nothing with none selected; both texts are trimmed
+    ''' when written back, and the active flag is taken from the dialog's checkbox.
     ''' </summary>
     Private Sub btnEditFindReplaceHTML_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditFindReplaceHTML.Click
+        If listView1.SelectedItems.Count = 0 Then Return
         Dim x As Integer = listView1.SelectedItems.Item(0).Index
         Dim htmlSource As String = listView1.Items(x).SubItems(0).Text
         Dim htmlReplaceBy As String = listView1.Items(x).SubItems(1).Text

@@ -113,8 +113,10 @@ Public Class SettingsDialogTests
     End Sub
 
     <Fact>
-    Public Sub AnEmptyDelayShowsTheErrorAndWritesNoFile()
-        Dim dlg As Form = Open(New AppSettings, 0)
+    Public Sub AnEmptyDelayShowsTheErrorWritesNoFileAndChangesNoSetting()
+        Dim s As New AppSettings
+        Dim dlg As Form = Open(s, 0)
+        C(dlg, "txtProxyServer").Text = "proxy.test"
         C(dlg, "txtCustomDelay").Text = ""
         Answer(Of Form)(Sub(f)
                             shown = f.Text
@@ -123,6 +125,8 @@ Public Class SettingsDialogTests
         Press(dlg, "btnButton")
         Assert.Equal(dlg.ProductName, shown)
         Assert.False(File.Exists(SettingsFile))
+        Assert.True(dlg.Visible)
+        Assert.Equal(Serialize(New AppSettings), Serialize(s))
     End Sub
 
     <Fact>
@@ -153,6 +157,7 @@ Public Class SettingsDialogTests
         Press(dlg, "btnAddPhrase")
         Enter(" ")
         Press(dlg, "btnAddPhrase")
+        Press(dlg, "btnEditWordorPhrase")
         list.SelectedIndex = 1
         Enter("B")
         Press(dlg, "btnEditWordorPhrase")
@@ -188,6 +193,8 @@ Public Class SettingsDialogTests
                 Enter(word)
                 Press(dlg, side(1))
             Next
+            Press(dlg, side(2))
+            Press(dlg, side(3))
             list.SelectedIndex = 0
             Enter("cart")
             Press(dlg, side(2))
@@ -213,6 +220,7 @@ Public Class SettingsDialogTests
                                              End Sub)
             Press(dlg, "btnAddFindReplaceHTML")
         Next
+        Press(dlg, "btnEditFindReplaceHTML")
         view.Items(2).Selected = True
         Answer(Of dlgFindAndReplaceHtml)(Sub(f)
                                              shown = C(f, "memoEditHtmlToReplace").Text & C(f, "memoEditReplaceBy").Text & C(f, "checkEditActive").Checked
