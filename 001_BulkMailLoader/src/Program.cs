@@ -167,7 +167,6 @@ namespace BulkMailLoader
                         XmlTextReader tReader = new XmlTextReader(tr);
                         tReader.XmlResolver = null;
                         _appSettings = (AppSettings)xmlReader.Deserialize(tReader);
-                        tr.Close();
                     }
 
                     //now set the language
