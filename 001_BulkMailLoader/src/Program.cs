@@ -69,10 +69,10 @@ namespace BulkMailLoader
                 {
                     CurrentVersion = autoUpdate.AppCurrentVersion;
 
-                    Version versionAvailalbeVersion = new Version(CurrentVersion);
-                    Version versionCurrentVersion = new Version(AvailableVersion);
+                    Version versionCurrentVersion = new Version(CurrentVersion);
+                    Version versionAvailableVersion = new Version(AvailableVersion);
 
-                    if (versionAvailalbeVersion < versionCurrentVersion)
+                    if (versionCurrentVersion < versionAvailableVersion)
                     {
                         //chance of user quitting
                         frmUpdateDownloadOptions frmOption = new frmUpdateDownloadOptions();
