@@ -143,14 +143,14 @@ namespace BulkMailLoader
 
         private static void DoStartup(string[] args)
         {
-            string a = string.Empty;
+            string arguments = string.Empty;
             if (args != null)
             {
                 foreach (string arg in args)
                 {
-                    a += " " + arg;
+                    arguments += " " + arg;
                 }
-                a = a.Trim();
+                arguments = arguments.Trim();
             }
 
             try
@@ -199,7 +199,7 @@ namespace BulkMailLoader
             }
             finally
             {
-                Application.Run(new frmMain(a));
+                Application.Run(new frmMain(arguments));
             }
 
         }
