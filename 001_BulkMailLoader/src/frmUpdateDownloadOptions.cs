@@ -203,11 +203,10 @@ namespace BulkMailLoader
 
         private void frmUpdateDownloadOptions_Load(object sender, EventArgs e)
         {
-            Point pto = new Point();
             Rectangle r = Screen.PrimaryScreen.WorkingArea;
 
 
-            pto = new Point(r.Width, Screen.PrimaryScreen.WorkingArea.Height);
+            Point pto = new Point(r.Width, r.Height);
             pto.Offset(-this.Size.Width,-this.Size.Height);
 
             this.Location = pto;
