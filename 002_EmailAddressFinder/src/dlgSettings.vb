@@ -191,9 +191,9 @@ Public Class dlgSettings
             ' The file sits in the parent of the user application data folder, so its path does
             ' not include that folder's version segment.
             Dim fileName As String = Application.UserAppDataPath & "\..\" & "EmailAddressFinderSettings.xml"
-            Dim x As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(AppSettings))
+            Dim serializer As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(AppSettings))
             configFileStream = New System.IO.StreamWriter(fileName)
-            x.Serialize(configFileStream, mySetting)
+            serializer.Serialize(configFileStream, mySetting)
             configFileStream.Close()
             Return True
         Catch ex As Exception
@@ -436,15 +436,15 @@ Public Class dlgSettings
     ''' </summary>
     Private Sub btnEditFindReplaceHTML_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditFindReplaceHTML.Click
         If listView1.SelectedItems.Count = 0 Then Return
-        Dim x As Integer = listView1.SelectedItems.Item(0).Index
-        Dim htmlSource As String = listView1.Items(x).SubItems(0).Text
-        Dim htmlReplaceBy As String = listView1.Items(x).SubItems(1).Text
-        Dim isActive As Boolean = listView1.Items(x).Checked
+        Dim itemIndex As Integer = listView1.SelectedItems.Item(0).Index
+        Dim htmlSource As String = listView1.Items(itemIndex).SubItems(0).Text
+        Dim htmlReplaceBy As String = listView1.Items(itemIndex).SubItems(1).Text
+        Dim isActive As Boolean = listView1.Items(itemIndex).Checked
         Dim frm As New dlgFindAndReplaceHtml(isActive, htmlSource, htmlReplaceBy)
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            listView1.Items(x).SubItems(0).Text = frm.memoEditHtmlToReplace.Text.Trim()
-            listView1.Items(x).SubItems(1).Text = frm.memoEditReplaceBy.Text.Trim
-            listView1.Items(x).Checked = frm.checkEditActive.Checked
+            listView1.Items(itemIndex).SubItems(0).Text = frm.memoEditHtmlToReplace.Text.Trim()
+            listView1.Items(itemIndex).SubItems(1).Text = frm.memoEditReplaceBy.Text.Trim
+            listView1.Items(itemIndex).Checked = frm.checkEditActive.Checked
         End If
     End Sub
 
@@ -467,7 +467,7 @@ Public Class dlgSettings
         ' With nothing selected, reading item 0 throws and the empty Catch turns the button press
         ' into a no-op.
         Try
-            Dim x As Integer = listView1.SelectedItems.Item(0).Index
+            Dim itemIndex As Integer = listView1.SelectedItems.Item(0).Index
             For Each item As ListViewItem In listView1.SelectedItems
                 item.Remove()
             Next
