@@ -8,6 +8,6 @@ if ! command -v mono > /dev/null || ! command -v xvfb-run > /dev/null || ! comma
     apt-get update
     DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb nginx-light socat
 fi
-for project in stubs/SetupStub 001_BulkMailLoader/src; do
+for project in stubs/SetupStub BulkMailLoader/src; do
     dotnet build -nologo -v q -c "${1:-Debug}" "$project"
 done

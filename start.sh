@@ -4,4 +4,4 @@
 cd "$(dirname "$0")" && bash build.sh Release || exit 1
 run=()
 [ -z "$DISPLAY" ] && run=(xvfb-run -a)
-MONO_IOMAP=all bash stubs/update-server/serve "${run[@]}" mono 001_BulkMailLoader/src/bin/Release/net48/BulkMailLoader.exe "$@"
+MONO_IOMAP=all bash stubs/update-server/serve "${run[@]}" mono BulkMailLoader/src/bin/Release/net48/BulkMailLoader.exe "$@"
