@@ -30,13 +30,13 @@ Public Class SettingsDialogTests
     End Function
 
     ''' <summary>A control by name, late bound: the forms keep their controls private.</summary>
-    Private Shared Function C(ByVal form As Form, ByVal name As String) As Object
+    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Object
         Return form.Controls.Find(name, True)(0)
     End Function
 
     ''' <summary>Brings the button's tab page to the front, as a person must, and clicks it.</summary>
     Private Shared Sub Press(ByVal form As Form, ByVal name As String)
-        Dim button As Control = C(form, name)
+        Dim button As Control = Find(form, name)
         Dim page As Control = button.Parent
         Do Until page Is Nothing OrElse TypeOf page Is TabPage
             page = page.Parent
@@ -66,8 +66,8 @@ Public Class SettingsDialogTests
     ''' <summary>Answers the next word dialog with text, keeping what it showed.</summary>
     Private Shared Sub Enter(ByVal text As String)
         Answer(Of AddPhrasesToExclude)(Sub(f)
-                                           shown = f.Text & "|" & C(f, "labelDescription").Text & "|" & C(f, "txtWordOrPhrase").Text
-                                           C(f, "txtWordOrPhrase").Text = text
+                                           shown = f.Text & "|" & Find(f, "labelDescription").Text & "|" & Find(f, "txtWordOrPhrase").Text
+                                           Find(f, "txtWordOrPhrase").Text = text
                                            Press(f, "btnOK")
                                        End Sub)
     End Sub
@@ -89,16 +89,16 @@ Public Class SettingsDialogTests
         s.AddHTMlToReplaceBY(New HTMLSourceToReplace("&amp;", "&", True))
         Dim dlg As Form = Open(s, 0)
         Dim names As String() = {"txtProxyServer", "txtProxyPort", "txtConnection", "txtSearchDuration", "spinEditMaxThreads", "spinEditMaximunURLs", "txtCustomDelay"}
-        Assert.Equal("proxy.test 8080 20 30 8 500 2", String.Join(" ", names.Select(Function(n) C(dlg, n).Text)))
+        Assert.Equal("proxy.test 8080 20 30 8 500 2", String.Join(" ", names.Select(Function(n) Find(dlg, n).Text)))
         names = {"listEmailPhrase", "listBoxControlUseURL", "listBoxControlDoNotUSeURL"}
-        Assert.Equal("noreply shop forum", String.Join(" ", names.Select(Function(n) C(dlg, n).Items(0))))
-        Assert.Equal({0, 3}, {C(dlg, "radioGroupSearchOptions").SelectedIndex, C(dlg, "radioGroupAutoSaveFrequency").SelectedIndex})
-        Dim rules = CType(C(dlg, "listView1"), ListView).Items.Cast(Of ListViewItem)
+        Assert.Equal("noreply shop forum", String.Join(" ", names.Select(Function(n) Find(dlg, n).Items(0))))
+        Assert.Equal({0, 3}, {Find(dlg, "radioGroupSearchOptions").SelectedIndex, Find(dlg, "radioGroupAutoSaveFrequency").SelectedIndex})
+        Dim rules = CType(Find(dlg, "listView1"), ListView).Items.Cast(Of ListViewItem)
         Assert.Equal("<b>,,False &amp;,&,True", String.Join(" ", rules.Select(Function(i) i.Text & "," & i.SubItems(1).Text & "," & i.Checked)))
 
-        C(dlg, "txtSearchDuration").Text = "45"
-        C(dlg, "txtPassword").Text = "secret"
-        C(dlg, "radioGroupSearchOptions").SelectedIndex = 1
+        Find(dlg, "txtSearchDuration").Text = "45"
+        Find(dlg, "txtPassword").Text = "secret"
+        Find(dlg, "radioGroupSearchOptions").SelectedIndex = 1
         Press(dlg, "btnButton")
 
         Dim stored As AppSettings
@@ -109,15 +109,15 @@ Public Class SettingsDialogTests
         Assert.Equal(45, stored.MaximunMinutes)
         Assert.False(stored.UseContainOnlyURL)
         Assert.DoesNotContain("secret", File.ReadAllText(SettingsFile))
-        Assert.Equal("secret", C(Open(stored, 0), "txtPassword").Text)
+        Assert.Equal("secret", Find(Open(stored, 0), "txtPassword").Text)
     End Sub
 
     <Fact>
     Public Sub AnEmptyDelayShowsTheErrorWritesNoFileAndChangesNoSetting()
         Dim s As New AppSettings
         Dim dlg As Form = Open(s, 0)
-        C(dlg, "txtProxyServer").Text = "proxy.test"
-        C(dlg, "txtCustomDelay").Text = ""
+        Find(dlg, "txtProxyServer").Text = "proxy.test"
+        Find(dlg, "txtCustomDelay").Text = ""
         Answer(Of Form)(Sub(f)
                             shown = f.Text
                             f.Close()
@@ -134,13 +134,13 @@ Public Class SettingsDialogTests
         Dim main As Form = Open(New frmMain(""))
         For Each server In {"proxy.test", "cancelled.test"}
             Answer(Of dlgSettings)(Sub(f)
-                                       C(f, "txtProxyServer").Text = server
+                                       Find(f, "txtProxyServer").Text = server
                                        Press(f, If(server = "proxy.test", "btnButton", "btnCancel"))
                                    End Sub)
             Press(main, "btnSettings")
         Next
         Answer(Of dlgSettings)(Sub(f)
-                                   shown = C(f, "txtProxyServer").Text
+                                   shown = Find(f, "txtProxyServer").Text
                                    f.Close()
                                End Sub)
         Press(Open(New frmMain("")), "btnSettings")
@@ -152,7 +152,7 @@ Public Class SettingsDialogTests
         Dim s As New AppSettings With {.UseEmailAddressPhrases = True}
         s.EmailAddressPhraseList.AddRange({"a", "b", "c"})
         Dim dlg As Form = Open(s, 0)
-        Dim list As ListBox = C(dlg, "listEmailPhrase")
+        Dim list As ListBox = Find(dlg, "listEmailPhrase")
         Enter("spam")
         Press(dlg, "btnAddPhrase")
         Enter(" ")
@@ -188,7 +188,7 @@ Public Class SettingsDialogTests
         Dim dlg As Form = Open(s, 0)
         For Each side In {({"listBoxControlUseURL", "brnContainLink", "btnEditContainLink", "btnRemoveContainLink", Resources.AddURLWordWinInclude}),
                           ({"listBoxControlDoNotUSeURL", "btnAddNotContainURL", "btnEditDotContainURL", "btnRemoveDoNotContainURL", Resources.AddURLWordWinNotInclude})}
-            Dim list = C(dlg, side(0))
+            Dim list = Find(dlg, side(0))
             For Each word In {"shop", "", "forum"}
                 Enter(word)
                 Press(dlg, side(1))
@@ -211,11 +211,11 @@ Public Class SettingsDialogTests
     Public Sub HtmlRulesAreAddedEditedAndRemoved()
         Dim s As New AppSettings
         Dim dlg As Form = Open(s, 0)
-        Dim view As ListView = C(dlg, "listView1")
+        Dim view As ListView = Find(dlg, "listView1")
         For Each source In {"<b>", "<i>", "<u>"}
             Answer(Of dlgFindAndReplaceHtml)(Sub(f)
-                                                 C(f, "memoEditHtmlToReplace").Text = " " & source & " "
-                                                 C(f, "memoEditReplaceBy").Text = "x"
+                                                 Find(f, "memoEditHtmlToReplace").Text = " " & source & " "
+                                                 Find(f, "memoEditReplaceBy").Text = "x"
                                                  Press(f, "btnOK")
                                              End Sub)
             Press(dlg, "btnAddFindReplaceHTML")
@@ -223,9 +223,9 @@ Public Class SettingsDialogTests
         Press(dlg, "btnEditFindReplaceHTML")
         view.Items(2).Selected = True
         Answer(Of dlgFindAndReplaceHtml)(Sub(f)
-                                             shown = C(f, "memoEditHtmlToReplace").Text & C(f, "memoEditReplaceBy").Text & C(f, "checkEditActive").Checked
-                                             C(f, "memoEditReplaceBy").Text = "y "
-                                             C(f, "checkEditActive").Checked = False
+                                             shown = Find(f, "memoEditHtmlToReplace").Text & Find(f, "memoEditReplaceBy").Text & Find(f, "checkEditActive").Checked
+                                             Find(f, "memoEditReplaceBy").Text = "y "
+                                             Find(f, "checkEditActive").Checked = False
                                              Press(f, "btnOK")
                                          End Sub)
         Press(dlg, "btnEditFindReplaceHTML")
@@ -246,21 +246,21 @@ Public Class SettingsDialogTests
         For Each pair In {"checkEditUsePhrase groupBoxPhrase", "checkEditUseProxyServer groupBoxProxy", "checkEditURLFilter groupBoxURLFilter",
                           "checkEditEnablWebPageVisitDelay groupBoxTimeOut"}
             Dim names As String() = pair.Split(" "c)
-            Assert.Equal(names(1) = "groupBoxProxy", C(dlg, names(1)).Enabled)
-            Assert.Equal(C(dlg, names(0)).Checked, C(dlg, names(1)).Enabled)
+            Assert.Equal(names(1) = "groupBoxProxy", Find(dlg, names(1)).Enabled)
+            Assert.Equal(Find(dlg, names(0)).Checked, Find(dlg, names(1)).Enabled)
             For Each value In {True, False}
-                C(dlg, names(0)).Checked = value
-                Assert.Equal(value, C(dlg, names(1)).Enabled)
+                Find(dlg, names(0)).Checked = value
+                Assert.Equal(value, Find(dlg, names(1)).Enabled)
             Next
         Next
-        Assert.False(C(dlg, "btnAddPhrase").Enabled)
+        Assert.False(Find(dlg, "btnAddPhrase").Enabled)
     End Sub
 
     <Theory, InlineData(0, False, 50000), InlineData(1, True, 20000)>
     Public Sub OnlyTheStandardEditionShowsTheUpgradeAndCapsTheUrls(ByVal edition As Integer, ByVal upgrade As Boolean, ByVal urls As Integer)
         Dim dlg As Form = Open(New AppSettings With {.MaxinumURLToFound = 50000}, edition)
-        C(dlg, "xtraTabControl1").SelectedIndex = 3
-        Assert.Equal({upgrade, upgrade}, {C(dlg, "lblProUpgradeMSG").Visible, C(dlg, "linkLabelUpgrade").Visible})
-        Assert.Equal(urls, CInt(C(dlg, "spinEditMaximunURLs").Value))
+        Find(dlg, "xtraTabControl1").SelectedIndex = 3
+        Assert.Equal({upgrade, upgrade}, {Find(dlg, "lblProUpgradeMSG").Visible, Find(dlg, "linkLabelUpgrade").Visible})
+        Assert.Equal(urls, CInt(Find(dlg, "spinEditMaximunURLs").Value))
     End Sub
 End Class
