@@ -55,7 +55,7 @@ namespace BulkMailLoader
             bool StartInstalled = true;
             string AvailableVersion = null;
             string UrlToDownLoad = null;
-            string CurrentVersion = null; string path;
+            string CurrentVersion = null;
 
             QUARITIXAutoUpdater.AutoUpdateConfig autoUpdate = new QUARITIXAutoUpdater.AutoUpdateConfig();
             if (autoUpdate.LoadConfig("https://www.extractor-updates.example/AppUpdaters/EmailListExtractorUpdateVersionv1.xml"))
@@ -63,9 +63,8 @@ namespace BulkMailLoader
                 
                 AvailableVersion = autoUpdate.AvailableVersion;
                 UrlToDownLoad = autoUpdate.AppFileURL;
-                path = Application.StartupPath;
                 string appFilename = autoUpdate.AppFileName;
-                if (autoUpdate.LoadLocalConfig(path + "\\EmailListExtractorCurrentVersion.xml"))
+                if (autoUpdate.LoadLocalConfig(Application.StartupPath + "\\EmailListExtractorCurrentVersion.xml"))
                 {
                     CurrentVersion = autoUpdate.AppCurrentVersion;
 
